@@ -220,14 +220,6 @@ Partial Class frmController
         frmScoreboard.hShotClockTime.Time = tsShotClock.Time
     End Sub
 
-    Private Sub btnFoulsHPlus1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
-        frmScoreboard.FoulsHomePlus1()
-    End Sub
-
-    Private Sub btnFoulsVPlus1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
-        frmScoreboard.FoulsVisitorPlus1()
-    End Sub
-
     Private Sub btnTolHMinus1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnTolHMinus1.Click
         frmScoreboard.TolHomeMinus1()
     End Sub
