@@ -92,16 +92,24 @@ Friend Module Ui
     ''' Runs oAct; once it shows a window whose type has the given name, oHandle gets the window.
     ''' </summary>
     Friend Sub WhenShown(ByVal sType As String, ByVal oHandle As Action(Of Form), ByVal oAct As Action)
+        Dim oError As Exception = Nothing
         Dim oTimer As New Windows.Forms.Timer With {.Interval = 20}
         AddHandler oTimer.Tick, Sub()
                                     Dim oWindow As Form = Application.OpenForms.Cast(Of Form).LastOrDefault(Function(f) f.GetType.Name = sType AndAlso f.Visible)
                                     If oWindow Is Nothing Then Exit Sub
                                     oTimer.Stop()
-                                    oHandle(oWindow)
+                                    Try
+                                        oHandle(oWindow)
+                                    Catch ex As Exception
+                                        ' A failed check closes the window, so the test ends.
+                                        oError = ex
+                                        oWindow.Close()
+                                    End Try
                                 End Sub
         oTimer.Start()
         oAct()
         oTimer.Dispose()
+        If oError IsNot Nothing Then Runtime.ExceptionServices.ExceptionDispatchInfo.Capture(oError).Throw()
     End Sub
 
     ''' <summary>
