@@ -523,8 +523,6 @@ Partial Class frmScoreboard
         For Each oWindow As Form In Application.OpenForms
             SetOn(oWindow, sProperty, oValue, sNames)
         Next
-        ' The scoreboard keeps the values even before its window is open.
-        If Not Application.OpenForms.Cast(Of Form).Contains(Me) Then SetOn(Me, sProperty, oValue, sNames)
     End Sub
 
     Private Sub SetOn(ByVal oWindow As Form, ByVal sProperty As String, ByVal oValue As Object, ByVal ParamArray sNames() As String)

@@ -208,7 +208,9 @@ Namespace MD.Common
             Dim frame As New Region(New Rectangle(Point.Empty, r.Size))
             frame.Exclude(New Rectangle(t, t, element.Width, element.Height))
             Region = frame
+            ' Right behind the element, which draws over the inside where a Region is not honoured (Mono).
             BringToFront()
+            Parent.Controls.SetChildIndex(Me, Parent.Controls.GetChildIndex(element))
             Visible = True
         End Sub
 

@@ -93,11 +93,11 @@ Namespace MD.LED
         End Function
     End Module
 
-    Public Class LEDNumber
+    ''' <summary>What LEDNumber and LEDTime share: their look, focus and repainting.</summary>
+    Public MustInherit Class LEDDisplay
         Inherits UserControl
         Private m_Type As LEDTypeEnum
 
-        Public Property MaxValue As Long = 99
         Public Property FontDigitFont As Font
         Public Property FontSize As Integer = 100
         Public Property PaddingHoriz As Integer
@@ -128,6 +128,15 @@ Namespace MD.LED
             End Set
         End Property
 
+        ''' <summary>The arrows reach the form's KeyDown instead of moving focus.</summary>
+        Protected Overrides Function IsInputKey(ByVal keyData As Keys) As Boolean
+            Select Case keyData
+                Case Keys.Left, Keys.Right, Keys.Up, Keys.Down
+                    Return True
+            End Select
+            Return MyBase.IsInputKey(keyData)
+        End Function
+
         Protected Overrides Sub OnMouseDown(ByVal e As MouseEventArgs)
             TakeFocus(Me)
             MyBase.OnMouseDown(e)
@@ -137,6 +146,12 @@ Namespace MD.LED
             MyBase.OnGotFocus(e)
             TakeFocus(Me)
         End Sub
+    End Class
+
+    Public Class LEDNumber
+        Inherits LEDDisplay
+
+        Public Property MaxValue As Long = 99
 
         Protected Overrides Sub OnPaint(ByVal e As PaintEventArgs)
             MyBase.OnPaint(e)
@@ -145,8 +160,7 @@ Namespace MD.LED
     End Class
 
     Public Class LEDTime
-        Inherits UserControl
-        Private m_Type As LEDTypeEnum
+        Inherits LEDDisplay
 
         Public Enum TextModeEnum
             Interpreted = 0
@@ -157,47 +171,8 @@ Namespace MD.LED
         Public Property ShowSeparators As Boolean = True
         Public Property SeparatorColor As Color
         Public Property PaddingSeparator As Integer
-        Public Property FontDigitFont As Font
-        Public Property FontSize As Integer = 100
-        Public Property PaddingHoriz As Integer
-        Public Property PaddingVertical As Integer
-        Public Property Spacing As Integer
 
-        Public Sub New()
-            SetStyle(ControlStyles.Selectable Or ControlStyles.ResizeRedraw Or ControlStyles.OptimizedDoubleBuffer, True)
-            TabStop = True
-        End Sub
-
-        Public Property DigitType As LEDTypeEnum
-            Get
-                Return m_Type
-            End Get
-            Set(ByVal value As LEDTypeEnum)
-                m_Type = value : Invalidate()
-            End Set
-        End Property
-
-        ''' <summary>The time shown, its parts split at ":" (e.g. "8:00"); missing leading parts show blank.</summary>
-        <Browsable(True), EditorBrowsable(EditorBrowsableState.Always), DesignerSerializationVisibility(DesignerSerializationVisibility.Visible)>
-        Public Overrides Property Text As String
-            Get
-                Return MyBase.Text
-            End Get
-            Set(ByVal value As String)
-                MyBase.Text = value : Invalidate()
-            End Set
-        End Property
-
-        Protected Overrides Sub OnMouseDown(ByVal e As MouseEventArgs)
-            TakeFocus(Me)
-            MyBase.OnMouseDown(e)
-        End Sub
-
-        Protected Overrides Sub OnGotFocus(ByVal e As EventArgs)
-            MyBase.OnGotFocus(e)
-            TakeFocus(Me)
-        End Sub
-
+        ''' <summary>Paints the time (Text, e.g. "8:00") split at ":" into Parts; missing leading parts show blank.</summary>
         Protected Overrides Sub OnPaint(ByVal e As PaintEventArgs)
             MyBase.OnPaint(e)
             Dim given As String() = If(Text, "").Split(":"c)
