@@ -53,7 +53,6 @@ Partial Class frmScoreboard
         Me.tasTeamNames = New MD.Common.TextAutoSize(False, lblTeamNameHome, lblTeamNameVisitor)
 
         ApplyOptions(Me)
-        RefreshFonts()
         NewGame()
         ShowWindows()
     End Sub
@@ -509,6 +508,8 @@ Partial Class frmScoreboard
             oContainer.Invalidate()
         Next
         oWindow.Invalidate(True)
+        ' New texts need new font sizes.
+        If oWindow Is Me Then RefreshFonts()
     End Sub
 
     Private Function LoadPicture(ByVal sName As String) As Image
