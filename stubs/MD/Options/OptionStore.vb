@@ -223,29 +223,23 @@ Namespace MD.Options
         End Sub
     End Class
 
-    ''' <summary>Fills KeySelect controls from a store and writes every change of them back to it.</summary>
-    Public Class KeyTransfer
-        Private Store As OptionStore, Prefix As String = ""
-        Private Names As New Dictionary(Of KeySelect, String)
+    ''' <summary>What KeyTransfer and ColorTransfer share: controls tied to option names, filled from a store or
+    ''' its defaults, every change written back under the prefix of the last load.</summary>
+    Public MustInherit Class OptionTransfer(Of T As Control)
+        Protected Store As OptionStore, Prefix As String = ""
+        Protected Names As New Dictionary(Of T, String)
 
-        Public Sub New(ByVal store As OptionStore)
+        Protected Sub New(ByVal store As OptionStore)
             Me.Store = store
         End Sub
 
-        Public Sub AddKeySelect(ByVal ks As KeySelect, ByVal name As String)
-            Names(ks) = name
-            AddHandler ks.KeyChanged, AddressOf Changed
-        End Sub
-
-        Private Sub Changed(ByRef sender As KeySelect, ByVal NewKey As Keys)
-            Store.Key(Prefix & Names(sender)) = NewKey
-        End Sub
+        ''' <summary>Shows the value of name (or its default) on the control and stores what it shows.</summary>
+        Protected MustOverride Sub Fill(ByVal control As T, ByVal name As String, ByVal dflt As Boolean)
 
         Private Sub Load(ByVal prefix As String, ByVal dflt As Boolean)
             Me.Prefix = prefix
-            For Each p As KeyValuePair(Of KeySelect, String) In Names
-                p.Key.KeyCode = If(dflt, Store.KeyDefault(prefix & p.Value), Store.Key(prefix & p.Value))
-                Store.Key(prefix & p.Value) = p.Key.KeyCode
+            For Each p As KeyValuePair(Of T, String) In Names
+                Fill(p.Key, prefix & p.Value, dflt)
             Next
         End Sub
 
@@ -258,13 +252,33 @@ Namespace MD.Options
         End Sub
     End Class
 
-    ''' <summary>Fills ColorSelect controls from a store and writes every change of them back to it.</summary>
-    Public Class ColorTransfer
-        Private Store As OptionStore, Prefix As String = ""
-        Private Names As New Dictionary(Of ColorSelect, String)
+    Public Class KeyTransfer
+        Inherits OptionTransfer(Of KeySelect)
 
         Public Sub New(ByVal store As OptionStore)
-            Me.Store = store
+            MyBase.New(store)
+        End Sub
+
+        Public Sub AddKeySelect(ByVal ks As KeySelect, ByVal name As String)
+            Names(ks) = name
+            AddHandler ks.KeyChanged, AddressOf Changed
+        End Sub
+
+        Private Sub Changed(ByRef sender As KeySelect, ByVal NewKey As Keys)
+            Store.Key(Prefix & Names(sender)) = NewKey
+        End Sub
+
+        Protected Overrides Sub Fill(ByVal ks As KeySelect, ByVal name As String, ByVal dflt As Boolean)
+            ks.KeyCode = If(dflt, Store.KeyDefault(name), Store.Key(name))
+            Store.Key(name) = ks.KeyCode
+        End Sub
+    End Class
+
+    Public Class ColorTransfer
+        Inherits OptionTransfer(Of ColorSelect)
+
+        Public Sub New(ByVal store As OptionStore)
+            MyBase.New(store)
         End Sub
 
         Public Sub AddColorSelect(ByVal cs As ColorSelect, ByVal name As String)
@@ -276,20 +290,9 @@ Namespace MD.Options
             Store.Color(Prefix & Names(sender)) = NewColor
         End Sub
 
-        Private Sub Load(ByVal prefix As String, ByVal dflt As Boolean)
-            Me.Prefix = prefix
-            For Each p As KeyValuePair(Of ColorSelect, String) In Names
-                p.Key.SelectedColor = If(dflt, Store.ColorDefault(prefix & p.Value), Store.Color(prefix & p.Value))
-                Store.Color(prefix & p.Value) = p.Key.SelectedColor
-            Next
-        End Sub
-
-        Public Sub LoadFromStore(ByVal prefix As String)
-            Load(prefix, False)
-        End Sub
-
-        Public Sub LoadFromDefaults(ByVal prefix As String)
-            Load(prefix, True)
+        Protected Overrides Sub Fill(ByVal cs As ColorSelect, ByVal name As String, ByVal dflt As Boolean)
+            cs.SelectedColor = If(dflt, Store.ColorDefault(name), Store.Color(name))
+            Store.Color(name) = cs.SelectedColor
         End Sub
     End Class
 
