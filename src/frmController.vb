@@ -202,7 +202,7 @@ Partial Class frmController
         frmScoreboard.ShotClockReset()
     End Sub
 
-    Private Sub btnShotClockReset2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnShotClockReset2.Click, btnShotClockReset2.Click
+    Private Sub btnShotClockReset2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnShotClockReset2.Click
         frmScoreboard.ShotClock2Reset()
     End Sub
 
