@@ -302,8 +302,7 @@ Partial Class frmController
     Private Sub btnExit_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnExit.Click
         ' Exit goes through the same close path as a user closing the window, with Cancel starting
         ' as False.
-        Dim myArgs As FormClosingEventArgs = New System.Windows.Forms.FormClosingEventArgs(CloseReason.UserClosing, False)
-        frmScoreboard.CloseScoreboard(myArgs)
+        frmScoreboard.CloseScoreboard(New System.Windows.Forms.FormClosingEventArgs(CloseReason.UserClosing, False))
     End Sub
 
     Private Sub btnShotClockStartStop_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnShotClockStartStop.Click
