@@ -189,7 +189,7 @@ Partial Class frmScoreboard
 
 #End Region
 
-#Region " Scoreboard Jobs "
+#Region " Scoreboard Actions "
 
     Public Sub PeriodClockStartStop()
         If hPeriodTime.Running Then

@@ -23,7 +23,7 @@ Public Class ControlScreenTests
     End Sub
 
     <Fact>
-    Public Sub ButtonsRunTheScoreboardJobsOnBothWindows()
+    Public Sub ButtonsRunTheScoreboardActionsOnBothWindows()
         Ui.Run(Sub()
                    Dim c = StartWithControlScreen()
                    AssertBothShowTheSame()

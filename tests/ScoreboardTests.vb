@@ -1,7 +1,7 @@
 Imports Direction = MD.Timing.TimeKeeper.CountDirectionEnum
 
 ''' <summary>
-''' The scoreboard's jobs, through its default instance as the program starts it.
+''' The scoreboard's actions, through its default instance as the program starts it.
 ''' </summary>
 Public Class ScoreboardTests
 
@@ -267,7 +267,7 @@ Public Class ScoreboardTests
     End Sub
 
     <Fact>
-    Public Sub EveryConfiguredKeyRunsItsJob()
+    Public Sub EveryConfiguredKeyRunsItsAction()
         Ui.Run(Sub()
                    Dim sb = Start()
                    Press(sb, Keys.A)
@@ -307,7 +307,7 @@ Public Class ScoreboardTests
                    Assert.Equal(Sound("Buzzer"), sb.m_oSound.SoundLocation)
                    Answer(DialogResult.Yes, Sub() Press(sb, Keys.N))
                    Assert.Equal("0", Text(sb, "lednScoreHome"))
-                   ' A key changed in the options runs the job instead of the default.
+                   ' A key changed in the options runs the action instead of the default.
                    SBOptions.Key("HomeScorePlus1") = Keys.H
                    Press(sb, Keys.A)
                    Press(sb, Keys.H)
